@@ -1,0 +1,191 @@
+Public Class Form1
+
+    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+    Private Sub BtnOK_Click(ByVal sender As Object, ByVal e As EventArgs)
+
+    End Sub
+
+
+    Private Sub txtmsg_Click(ByVal sender As Object, ByVal e As EventArgs)
+
+    End Sub
+
+    Private Sub btnExit_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Me.Close()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Dim TE, dE As Double
+    Public dL As Double
+    Dim TL, lambda As Double
+
+    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewButton.Click
+
+        If TextBox_TE.Text = "" Then
+            MessageBox.Show("remplir Taille échantillon")
+            Exit Sub
+        End If
+
+        If TextBox_dE.Text = "" Then
+            MessageBox.Show("remplir Nombre défauts")
+            Exit Sub
+        End If
+
+        If TextBox_TL.Text = "" Then
+            MessageBox.Show("remplir Taille du Lot")
+            Exit Sub
+        End If
+
+        Dim I As Long
+        ' These locals hide the fields of the same names, so this handler never sets those fields.
+        Dim TE, dE, dL, TL, lambda As Double
+
+        ' The text is converted to Double using the current culture, and non-numeric text throws.
+        TE = TextBox_TE.Text
+        dE = TextBox_dE.Text
+        TL = TextBox_TL.Text
+
+        ' Unlike the checks above, this one does not stop the calculation.
+        If dE > TE Then
+            MessageBox.Show("Le nombre de défauts doit être inférieur à la taille de l'échantillon")
+        End If
+
+        ' Estimated defect rate. Example: 2 defects in a sample of 50 gives 3/52 ≈ 0.058, and a
+        ' lot of 1000 then shows Int(57.7) = 57.
+        lambda = (dE + 1) / (TE + 2)
+        TextBox_res1.Text = Int(TL * lambda)
+
+        Dim MP, CP, CP2, y, z As Double
+        Dim x As Long
+        Dim Inf, Sup As Long
+
+
+        If TextBox_nbdef.Text <> "" Then
+            dL = TextBox_nbdef.Text
+        End If
+        '
+        ' calcul des intervalles de confiance
+        '
+        CP2 = 1
+
+        For I = 1 To dE + 1
+            CP2 = CP2 * (TE - dE + I) / (TE + TL - dE + I)
+        Next I
+
+
+        ' z starts as the log of the same product as CP2, which is the weight for zero defects in
+        ' the lot.
+        z = 0
+        For I = 1 To dE + 1
+            z = z + Math.Log((TE - dE + I)) - Math.Log(TE + TL - dE + I)
+        Next I
+
+
+        ' borne inf
+        While CP < 0.025
+            ' Adds the log of the ratio between the weights of x+1 and x lot defects, so z steps
+            ' to the next count without recomputing factorials. CP then sums those weights.
+            z = z + Math.Log(dE + x + 1) + Math.Log((TL - x)) - Math.Log(x + 1) - Math.Log(TE + TL - dE - x)
+            y = Math.Exp(z)
+            CP = CP + y
+            x = x + 1
+            ' MP keeps CP at the step where x reaches dL. If x never reaches dL, MP stays 0 and
+            ' the shown probability is 1.
+            If x = dL Then
+                MP = CP
+            End If
+
+        End While
+        ' Inf is the first count where CP reaches 2.5%. The next loop carries on from this x and
+        ' CP, so it must run second.
+        Inf = x
+        ' borne sup
+        While CP < 0.975
+            z = z + Math.Log(dE + x + 1) + Math.Log((TL - x)) - Math.Log(x + 1) - Math.Log(TE + TL - dE - x)
+            y = Math.Exp(z)
+            CP = CP + y
+            x = x + 1
+            If x = dL Then
+                MP = CP
+            End If
+        End While
+        Sup = x
+        TextBox_res2.Text = Inf & " - " & Sup
+
+        If TextBox_nbdef.Text <> "" Then
+            TextBox_resdef.Text = Math.Round(1 - MP, 2)
+
+        End If
+
+    End Sub
+
+    Private Sub OpenFileDialog1_FileOk(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
+
+    End Sub
+
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub Label1_Click_1(sender As Object, e As EventArgs) Handles Label10.Click
+
+    End Sub
+
+    Private Sub Label2_Click(sender As Object, e As EventArgs) Handles Label2.Click
+
+    End Sub
+
+    Private Sub Label5_Click(sender As Object, e As EventArgs) Handles Label5.Click
+
+    End Sub
+
+    Private Sub TextBox4_TextChanged(sender As Object, e As EventArgs) Handles TextBox_res1.TextChanged
+
+    End Sub
+
+    Private Sub GroupBox1_Enter(sender As Object, e As EventArgs) Handles GroupBox2.Enter
+
+    End Sub
+
+    Private Sub Label4_Click(sender As Object, e As EventArgs) Handles Label12.Click
+
+    End Sub
+    Private Sub Button1_Click_2(sender As Object, e As EventArgs)
+
+    End Sub
+
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+
+        MessageBox.Show("Mode d'emploi :" & vbCrLf & "remplir taille échantillon, nb défauts, taille lot" & vbcrlf & "cliquer sur lancer" & vbcrlf & "optionnel : nb défauts redoutés, puis à nouveau lancer")
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+
+        TextBox_TE.Text = ""
+        TextBox_dE.Text = ""
+        TextBox_TL.Text = ""
+        TextBox_res1.Text = ""
+        TextBox_res2.Text = ""
+        TextBox_nbdef.Text = ""
+        TextBox_resdef.Text = ""
+
+    End Sub
+
+    Private Sub TextBox12_TextChanged(sender As Object, e As EventArgs) Handles TextBox_TE.TextChanged
+
+    End Sub
+
+    Private Sub TextBox_res2_TextChanged(sender As Object, e As EventArgs) Handles TextBox_res2.TextChanged
+
+    End Sub
+End Class

@@ -56,7 +56,7 @@ Partial Class Form1
         Me.NewButton.FlatAppearance.BorderSize = 2
         Me.NewButton.Location = New System.Drawing.Point(496, 181)
         Me.NewButton.Name = "NewButton"
-        Me.NewButton.Size = New System.Drawing.Size(122, 26)
+        Me.NewButton.Size = New System.Drawing.Size(122, 30)
         Me.NewButton.TabIndex = 10
         Me.NewButton.Text = "Lancer le calcul"
         Me.NewButton.UseVisualStyleBackColor = True
@@ -126,7 +126,7 @@ Partial Class Form1
         Me.Button2.FlatAppearance.BorderSize = 2
         Me.Button2.Location = New System.Drawing.Point(496, 288)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(122, 26)
+        Me.Button2.Size = New System.Drawing.Size(122, 30)
         Me.Button2.TabIndex = 45
         Me.Button2.Text = "Mode d'emploi"
         Me.Button2.UseVisualStyleBackColor = True
@@ -235,7 +235,7 @@ Partial Class Form1
         Me.Button3.FlatAppearance.BorderSize = 2
         Me.Button3.Location = New System.Drawing.Point(496, 340)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(122, 26)
+        Me.Button3.Size = New System.Drawing.Size(122, 30)
         Me.Button3.TabIndex = 47
         Me.Button3.Text = "Clear"
         Me.Button3.UseVisualStyleBackColor = True

@@ -54,9 +54,9 @@ Public Class Form1
         dE = TextBox_dE.Text
         TL = TextBox_TL.Text
 
-        ' Unlike the checks above, this one does not stop the calculation.
         If dE > TE Then
             MessageBox.Show("Le nombre de défauts doit être inférieur à la taille de l'échantillon")
+            Exit Sub
         End If
 
         ' Estimated defect rate. Example: 2 defects in a sample of 50 gives 3/52 ≈ 0.058, and a

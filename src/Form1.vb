@@ -91,9 +91,10 @@ Public Class Form1
 
 
         ' borne inf
+        CP = CP2
         While CP < 0.025
             ' Adds the log of the ratio between the weights of x+1 and x lot defects, so z steps
-            ' to the next count without recomputing factorials. CP then sums those weights.
+            ' to the next count without recomputing factorials. CP then sums those weights from 0.
             z = z + Math.Log(dE + x + 1) + Math.Log((TL - x)) - Math.Log(x + 1) - Math.Log(TE + TL - dE - x)
             y = Math.Exp(z)
             CP = CP + y

@@ -99,8 +99,7 @@ Public Class Form1
             y = Math.Exp(z)
             CP = CP + y
             x = x + 1
-            ' MP keeps CP at the step where x reaches dL. If x never reaches dL, MP stays 0 and
-            ' the shown probability is 1.
+            ' MP keeps CP at the step where x reaches dL.
             If x = dL Then
                 MP = CP
             End If
@@ -120,6 +119,16 @@ Public Class Form1
             End If
         End While
         Sup = x
+        ' au-delà de la borne sup, jusqu'au nombre de défauts redoutés
+        While x < dL
+            z = z + Math.Log(dE + x + 1) + Math.Log((TL - x)) - Math.Log(x + 1) - Math.Log(TE + TL - dE - x)
+            y = Math.Exp(z)
+            CP = CP + y
+            x = x + 1
+            If x = dL Then
+                MP = CP
+            End If
+        End While
         TextBox_res2.Text = Inf & " - " & Sup
 
         If TextBox_nbdef.Text <> "" Then

@@ -30,17 +30,17 @@ Public Class Form1
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewButton.Click
 
-        If TextBox_TE.Text = "" Then
+        If Not IsNumeric(TextBox_TE.Text) Then
             MessageBox.Show("remplir Taille échantillon")
             Exit Sub
         End If
 
-        If TextBox_dE.Text = "" Then
+        If Not IsNumeric(TextBox_dE.Text) Then
             MessageBox.Show("remplir Nombre défauts")
             Exit Sub
         End If
 
-        If TextBox_TL.Text = "" Then
+        If Not IsNumeric(TextBox_TL.Text) Then
             MessageBox.Show("remplir Taille du Lot")
             Exit Sub
         End If
@@ -49,7 +49,7 @@ Public Class Form1
         ' These locals hide the fields of the same names, so this handler never sets those fields.
         Dim TE, dE, dL, TL, lambda As Double
 
-        ' The text is converted to Double using the current culture, and non-numeric text throws.
+        ' The text is converted to Double using the current culture, once the checks above see a number.
         TE = TextBox_TE.Text
         dE = TextBox_dE.Text
         TL = TextBox_TL.Text
@@ -69,7 +69,7 @@ Public Class Form1
         Dim Inf, Sup As Long
 
 
-        If TextBox_nbdef.Text <> "" Then
+        If IsNumeric(TextBox_nbdef.Text) Then
             dL = TextBox_nbdef.Text
         End If
         '
@@ -131,7 +131,7 @@ Public Class Form1
         End While
         TextBox_res2.Text = Inf & " - " & Sup
 
-        If TextBox_nbdef.Text <> "" Then
+        If IsNumeric(TextBox_nbdef.Text) Then
             TextBox_resdef.Text = Math.Round(1 - MP, 2)
 
         End If

@@ -103,10 +103,14 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub EmptyLotSizeAsksForItAndComputesNothing()
+    Public Sub EmptyOrNonNumericFieldAsksForItAndComputesNothing()
         Dim shown As List(Of String) = Nothing
         Using f = Compute("50", "2", "", shown:=shown)
             Assert.Equal({"remplir Taille du Lot"}, shown)
+            Assert.Equal("", f.TextBox_res1.Text)
+        End Using
+        Using f = Compute("abc", "2", "1000", shown:=shown)
+            Assert.Equal({"remplir Taille échantillon"}, shown)
             Assert.Equal("", f.TextBox_res1.Text)
         End Using
     End Sub
@@ -123,6 +127,11 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub FearedNumberInsideAndAboveTheInterval()
+        ' A feared number that is not a number gives no probability.
+        Using f = Compute("50", "2", "1000", "x")
+            Assert.Equal("11 - 137", f.TextBox_res2.Text)
+            Assert.Equal("", f.TextBox_resdef.Text)
+        End Using
         Using f = Compute("50", "2", "1000", "100")
             Assert.Equal("0.11", f.TextBox_resdef.Text)
         End Using

@@ -99,9 +99,9 @@ Public Class Form1
             y = Math.Exp(z)
             CP = CP + y
             x = x + 1
-            ' MP keeps CP at the step where x reaches dL.
+            ' MP keeps the sum below dL, so 1 - MP is the probability of at least dL.
             If x = dL Then
-                MP = CP
+                MP = CP - y
             End If
 
         End While
@@ -115,7 +115,7 @@ Public Class Form1
             CP = CP + y
             x = x + 1
             If x = dL Then
-                MP = CP
+                MP = CP - y
             End If
         End While
         Sup = x
@@ -126,7 +126,7 @@ Public Class Form1
             CP = CP + y
             x = x + 1
             If x = dL Then
-                MP = CP
+                MP = CP - y
             End If
         End While
         TextBox_res2.Text = Inf & " - " & Sup

@@ -127,6 +127,10 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub FearedNumberInsideAndAboveTheInterval()
+        ' "proba supérieur ou égal": the weight of the feared number itself counts.
+        Using f = Compute("10", "0", "10", "1")
+            Assert.Equal("0.48", f.TextBox_resdef.Text)
+        End Using
         ' A feared number that is not a number gives no probability.
         Using f = Compute("50", "2", "1000", "x")
             Assert.Equal("11 - 137", f.TextBox_res2.Text)

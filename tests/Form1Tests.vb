@@ -32,8 +32,11 @@ Public Class Form1Tests
                 Next
             End Sub
         timer.Start()
-        action()
-        timer.Dispose()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
         Return seen
     End Function
 

@@ -23,7 +23,7 @@ Partial Class Form1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
-        Me.NewButton = New System.Windows.Forms.Button()
+        Me.Button_calcul = New System.Windows.Forms.Button()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -51,15 +51,15 @@ Partial Class Form1
         Me.GroupBox4.SuspendLayout()
         Me.SuspendLayout()
         '
-        'NewButton
+        'Button_calcul
         '
-        Me.NewButton.FlatAppearance.BorderSize = 2
-        Me.NewButton.Location = New System.Drawing.Point(496, 181)
-        Me.NewButton.Name = "NewButton"
-        Me.NewButton.Size = New System.Drawing.Size(122, 30)
-        Me.NewButton.TabIndex = 10
-        Me.NewButton.Text = "Lancer le calcul"
-        Me.NewButton.UseVisualStyleBackColor = True
+        Me.Button_calcul.FlatAppearance.BorderSize = 2
+        Me.Button_calcul.Location = New System.Drawing.Point(496, 181)
+        Me.Button_calcul.Name = "Button_calcul"
+        Me.Button_calcul.Size = New System.Drawing.Size(122, 30)
+        Me.Button_calcul.TabIndex = 10
+        Me.Button_calcul.Text = "Lancer le calcul"
+        Me.Button_calcul.UseVisualStyleBackColor = True
         '
         'OpenFileDialog1
         '
@@ -270,7 +270,7 @@ Partial Class Form1
         Me.Controls.Add(Me.TextBox_res2)
         Me.Controls.Add(Me.TextBox_res1)
         Me.Controls.Add(Me.Label2)
-        Me.Controls.Add(Me.NewButton)
+        Me.Controls.Add(Me.Button_calcul)
         Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "Form1"
@@ -285,7 +285,7 @@ Partial Class Form1
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents NewButton As System.Windows.Forms.Button
+    Friend WithEvents Button_calcul As System.Windows.Forms.Button
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label

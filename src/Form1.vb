@@ -28,7 +28,7 @@ Public Class Form1
     Public dL As Double
     Dim TL, lambda As Double
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewButton.Click
+    Private Sub Button_calcul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_calcul.Click
 
         If Not IsNumeric(TextBox_TE.Text) Then
             MessageBox.Show("remplir Taille échantillon")

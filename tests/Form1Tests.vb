@@ -48,7 +48,7 @@ Public Class Form1Tests
         Box(f, "TextBox_dE").Text = dE
         Box(f, "TextBox_TL").Text = tl
         Box(f, "TextBox_nbdef").Text = nbdef
-        shown = Messages(Sub() f.NewButton.PerformClick())
+        shown = Messages(Sub() f.Button_calcul.PerformClick())
         Return f
     End Function
 

@@ -146,7 +146,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Label1_Click_1(sender As Object, e As EventArgs) Handles Label10.Click
+    Private Sub Label10_Click(sender As Object, e As EventArgs) Handles Label10.Click
 
     End Sub
 
@@ -158,15 +158,15 @@ Public Class Form1
 
     End Sub
 
-    Private Sub TextBox4_TextChanged(sender As Object, e As EventArgs) Handles TextBox_res1.TextChanged
+    Private Sub TextBox_res1_TextChanged(sender As Object, e As EventArgs) Handles TextBox_res1.TextChanged
 
     End Sub
 
-    Private Sub GroupBox1_Enter(sender As Object, e As EventArgs) Handles GroupBox2.Enter
+    Private Sub GroupBox2_Enter(sender As Object, e As EventArgs) Handles GroupBox2.Enter
 
     End Sub
 
-    Private Sub Label4_Click(sender As Object, e As EventArgs) Handles Label12.Click
+    Private Sub Label12_Click(sender As Object, e As EventArgs) Handles Label12.Click
 
     End Sub
     Private Sub Button1_Click_2(sender As Object, e As EventArgs)
@@ -191,7 +191,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub TextBox12_TextChanged(sender As Object, e As EventArgs) Handles TextBox_TE.TextChanged
+    Private Sub TextBox_TE_TextChanged(sender As Object, e As EventArgs) Handles TextBox_TE.TextChanged
 
     End Sub
 
